@@ -47,7 +47,7 @@ Namespace System.Speech.Synthesis
         Private Const Program As String = "espeak-ng"
         Private Shared voicesCache As System.Collections.ObjectModel.ReadOnlyCollection(Of InstalledVoice)
         Private ReadOnly gate As New Object()
-        Private ReadOnly pending As New Queue(Of String())
+        Private ReadOnly pending As New Queue(Of KeyValuePair(Of System.Diagnostics.Process, String))
         Private current As System.Diagnostics.Process
         Private selected As VoiceInfo
         Private volumeValue As Integer = 100
@@ -122,13 +122,12 @@ Namespace System.Speech.Synthesis
             selected = v.VoiceInfo
         End Sub
 
+        ' Speaking from SpeakAsync until the last queued espeak-ng has exited. Process members are
+        ' never used with the gate held: Mono raises Exited from inside them, and OnExited takes it.
         Public ReadOnly Property State As SynthesizerState
             Get
                 SyncLock gate
-                    If pending.Count > 0 OrElse (current IsNot Nothing AndAlso Not current.HasExited) Then
-                        Return SynthesizerState.Speaking
-                    End If
-                    Return SynthesizerState.Ready
+                    Return If(current IsNot Nothing, SynthesizerState.Speaking, SynthesizerState.Ready)
                 End SyncLock
             End Get
         End Property
@@ -143,39 +142,63 @@ Namespace System.Speech.Synthesis
             If textToSpeak Is Nothing Then Throw New ArgumentNullException(NameOf(textToSpeak))
             Dim args = "-b 1 -a " & volumeValue & " -s " & Speed() & " --stdin"
             If selected IsNot Nothing Then args = "-v """ & selected.EspeakVoice & """ " & args
+            Dim p As New System.Diagnostics.Process()
+            p.StartInfo = New System.Diagnostics.ProcessStartInfo(Program, args) With {
+                .UseShellExecute = False, .CreateNoWindow = True, .RedirectStandardInput = True}
+            p.EnableRaisingEvents = True
+            AddHandler p.Exited, AddressOf OnExited
+            Dim job As KeyValuePair(Of System.Diagnostics.Process, String)
             SyncLock gate
-                pending.Enqueue(New String() {args, textToSpeak})
-                If current Is Nothing Then StartNext()
+                pending.Enqueue(New KeyValuePair(Of System.Diagnostics.Process, String)(p, textToSpeak))
+                If current IsNot Nothing Then Return
+                job = TakeNext()
             End SyncLock
+            Run(job)
         End Sub
 
-        ' Called with gate held: starts the next queued prompt, if any.
-        Private Sub StartNext()
-            current = Nothing
-            While current Is Nothing AndAlso pending.Count > 0
-                Dim job = pending.Dequeue()
-                Dim p As New System.Diagnostics.Process()
-                p.StartInfo = New System.Diagnostics.ProcessStartInfo(Program, job(0)) With {
-                    .UseShellExecute = False, .CreateNoWindow = True, .RedirectStandardInput = True}
-                p.EnableRaisingEvents = True
-                AddHandler p.Exited, AddressOf OnExited
+        ' With the gate held: makes the next queued prompt current (Key is Nothing when none is left).
+        Private Function TakeNext() As KeyValuePair(Of System.Diagnostics.Process, String)
+            Dim job As KeyValuePair(Of System.Diagnostics.Process, String) = Nothing
+            If pending.Count > 0 Then job = pending.Dequeue()
+            current = job.Key
+            Return job
+        End Function
+
+        ' Starts espeak-ng and hands it the text; a prompt that cannot start is skipped.
+        Private Sub Run(job As KeyValuePair(Of System.Diagnostics.Process, String))
+            While job.Key IsNot Nothing
                 Try
-                    p.Start()
-                    current = p
-                    Dim bytes = New System.Text.UTF8Encoding(False).GetBytes(job(1))
-                    p.StandardInput.BaseStream.Write(bytes, 0, bytes.Length)
-                    p.StandardInput.Close()
+                    job.Key.Start()
                 Catch ex As Exception
-                    ' No espeak-ng, or it died before reading: this prompt is skipped.
+                    SyncLock gate
+                        If job.Key IsNot current Then Return
+                        job = TakeNext()
+                    End SyncLock
+                    Continue While
                 End Try
+                Dim cancelled As Boolean
+                SyncLock gate
+                    cancelled = job.Key IsNot current
+                End SyncLock
+                Try
+                    If cancelled Then job.Key.Kill() : Return ' SpeakAsyncCancelAll came in meanwhile
+                    Dim bytes = New System.Text.UTF8Encoding(False).GetBytes(job.Value)
+                    job.Key.StandardInput.BaseStream.Write(bytes, 0, bytes.Length)
+                    job.Key.StandardInput.Close()
+                Catch ex As Exception
+                    ' It died or was cancelled before reading everything; Exited moves on.
+                End Try
+                Return
             End While
         End Sub
 
         Private Sub OnExited(sender As Object, e As EventArgs)
+            Dim job As KeyValuePair(Of System.Diagnostics.Process, String) = Nothing
             SyncLock gate
-                If sender Is current Then StartNext()
+                If sender Is current Then job = TakeNext()
             End SyncLock
             DirectCast(sender, System.Diagnostics.Process).Dispose()
+            Run(job)
         End Sub
 
         Public Sub SpeakAsyncCancelAll()
@@ -187,10 +210,10 @@ Namespace System.Speech.Synthesis
             End SyncLock
             If p Is Nothing Then Return
             Try
-                If Not p.HasExited Then p.Kill()
+                p.Kill()
                 p.WaitForExit(1000)
             Catch ex As Exception
-                ' It ended on its own meanwhile.
+                ' It had ended already, or had not started yet.
             End Try
         End Sub
 
