@@ -14,7 +14,6 @@ Module Module_Dictation
         KewordRecog_StopRecognition()
         Form1.Chk_DICT.Checked = True
         Form1.Lbl_SrMessage.Visible = True
-        Form1.Lbl_SrMessage.Refresh()
         Sound_SpeechDictationStart2()
         Try
             If DictSRE Is Nothing Then

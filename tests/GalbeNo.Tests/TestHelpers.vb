@@ -69,6 +69,11 @@ Friend NotInheritable Class App
         Run(Sub() GetType(Control).GetMethod(methodName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c(), {args}))
     End Sub
 
+    ' Clicks without waiting, for a click that opens a modal dialog.
+    Friend Shared Sub ClickLater(c As Func(Of Control))
+        Host.BeginInvoke(New Action(Sub() Click(c)))
+    End Sub
+
     ' Speaks into the microphone: one utterance a line.
     Friend Shared Sub Say(utterance As String)
         IO.File.AppendAllText(MicFile, utterance & vbLf)
