@@ -72,21 +72,20 @@ Public Class MyTextBox
         ' The decimals are those of RoundingStep, or two when there is no rounding.
         Dim decimals As Integer = 2
         If RoundingStep > 0 Then
-            Dim s As String = RoundingStep.ToString(Globalization.CultureInfo.InvariantCulture)
+            Dim s As String = RoundingStep.ToString(GCI)
             Dim p As Integer = s.IndexOf("."c)
             decimals = If(p < 0, 0, s.Length - p - 1)
         End If
         Dim fmt As String = "0"
         If decimals > 0 Then fmt &= "." & New String(If(_SuppressZeros, "#"c, "0"c), decimals)
-        Return v.ToString(fmt, Globalization.CultureInfo.InvariantCulture)
+        Return v.ToString(fmt, GCI)
     End Function
 
     Protected Overrides Sub OnTextChanged(e As EventArgs)
         ' Typed text updates the value when it parses, but is not rewritten while typing.
         If Not WritingText Then
             Dim v As Double
-            If Double.TryParse(Text.Trim, Globalization.NumberStyles.Float,
-                               Globalization.CultureInfo.InvariantCulture, v) Then
+            If Double.TryParse(Text.Trim, Globalization.NumberStyles.Float, GCI, v) Then
                 _NumericValue = Adjust(v)
             End If
         End If

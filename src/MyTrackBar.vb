@@ -5,8 +5,6 @@
 Public Class MyTrackBar
     Inherits Control
 
-    Public Event ValueChanged As EventHandler
-
     Private Const ThumbWidth As Integer = 12
 
     Private _Minimum As Integer = 0
@@ -60,7 +58,6 @@ Public Class MyTrackBar
             If value = _Value Then Return
             _Value = value
             Invalidate()
-            RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Set
     End Property
 

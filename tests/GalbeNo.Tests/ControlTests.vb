@@ -1,7 +1,13 @@
+' The controls are made on the program's thread: a control made on another thread would take
+' Mono's WinForms synchronization context there, where no message loop runs.
 Public Class ControlTests
 
     <Fact>
     Public Sub MyTrackBar_KeepsValueInItsBoundsAndMapsTheThumbThroughLogaritmicity()
+        App.Run(AddressOf TrackBarCase)
+    End Sub
+
+    Private Sub TrackBarCase()
         Dim tk As New GalbeNo.MyTrackBar With {.Minimum = 50, .Maximum = 150, .Value = 200}
         Assert.Equal(150, tk.Value)
         tk.Value = 10
@@ -17,6 +23,10 @@ Public Class ControlTests
 
     <Fact>
     Public Sub MyTextBox_TextAndNumberFollowEachOtherWithinBoundsAndRounding()
+        App.Run(AddressOf TextBoxCase)
+    End Sub
+
+    Private Sub TextBoxCase()
         Dim tb As New GalbeNo.MyTextBox With {.MinValue = -1, .MaxValue = 990, .SuppressZeros = True}
         tb.Text = "6"
         Assert.Equal(6.0, tb.NumericValue)

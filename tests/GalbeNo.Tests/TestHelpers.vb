@@ -87,13 +87,22 @@ Friend NotInheritable Class App
         Return port
     End Function
 
+    ' The stand-in server runs inside the test process, so it ends with it.
     Private Shared Function StartOpenAiServer() As String
         Dim port = FreePort()
-        Dim exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "OpenAiServer.exe")
-        Dim onMono = Type.GetType("Mono.Runtime") IsNot Nothing
-        Dim p = Process.Start(New ProcessStartInfo(If(onMono, "mono", exe), If(onMono, """" & exe & """ ", "") & port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() p.Kill()
-        p.StandardOutput.ReadLine()
+        Dim main = Reflection.Assembly.LoadFrom(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "OpenAiServer.exe")).EntryPoint
+        Dim t As New Threading.Thread(Sub() main.Invoke(Nothing, {New String() {port.ToString()}})) With {.IsBackground = True}
+        t.Start()
+        Dim sw = Stopwatch.StartNew()
+        Do
+            Try
+                Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
+                End Using
+                Exit Do
+            Catch ex As Net.Sockets.SocketException When sw.Elapsed.TotalSeconds < 10
+                Threading.Thread.Sleep(50)
+            End Try
+        Loop
         Return "http://127.0.0.1:" & port & "/"
     End Function
 
