@@ -17,19 +17,27 @@ Module Module_KeywordRecognition
     Private ReadOnly StrCulture As String = "en-US"
 
     Friend Sub SR_Initialize()
-        ' Re-initializing stops the previous engine before replacing it, so a new keyword, decoy
-        ' setting or microphone takes effect on the next start.
+        ' Re-initializing stops and releases the previous engine before replacing it, so a new
+        ' keyword, decoy setting or microphone takes effect on the next start.
         If SRE IsNot Nothing Then
             ' sometimes recheck, with an error change microphone propery
             KewordRecog_StopRecognition()
+            RemoveHandler SRE.SpeechRecognized, AddressOf OnSpeechRecognized
+            RemoveHandler SRE.SpeechHypothesized, AddressOf OnSpeechHypothesized
+            SRE.Dispose()
             SRE = Nothing
         End If
+        KeywordRecognitionWorking = False
         Try
             ' If no en-US recognizer is installed, this constructor throws and the outer Catch
             ' tells the user to add English US.
             SRE = New System.Speech.Recognition.SpeechRecognitionEngine(New System.Globalization.CultureInfo(StrCulture))
             SRE.MaxAlternates = 5
-            SRE.SetInputToDefaultAudioDevice()
+            ' A missing microphone is reported by the second attempt below.
+            Try
+                SRE.SetInputToDefaultAudioDevice()
+            Catch ex As InvalidOperationException
+            End Try
 
             Dim somethings As Choices = New Choices()
 
@@ -414,8 +422,13 @@ Module Module_KeywordRecognition
         ' The flag keeps RecognizeAsync from being started twice on the same engine.
         If KeywordRecognizing Then Exit Sub
         If Not KeywordRecognitionWorking Then Exit Sub
-        ' Input is reattached on every start, so the current default device is used.
-        SRE.SetInputToDefaultAudioDevice()
+        ' Input is reattached on every start, so the current default device is used. With no
+        ' device the keyword listener stays stopped until the next start.
+        Try
+            SRE.SetInputToDefaultAudioDevice()
+        Catch ex As InvalidOperationException
+            Exit Sub
+        End Try
         SRE.RecognizeAsync(RecognizeMode.Multiple)
         KeywordRecognizing = True
     End Sub

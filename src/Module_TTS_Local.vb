@@ -40,9 +40,9 @@ Module Module_TTS_Local
         For Each voice_ As InstalledVoice In TTSL.GetInstalledVoices()
             ' t(2) is the third word of the label, which for built labels is the description's
             ' second word. The first voice whose description contains it is chosen, and "" means
-            ' no match.
+            ' no match, as it does for a label of fewer than three words.
             Dim t() = s.Split(" "c)
-            If voice_.VoiceInfo.Description.Contains(t(2)) Then
+            If t.Length > 2 AndAlso voice_.VoiceInfo.Description.Contains(t(2)) Then
                 voice_name = voice_.VoiceInfo.Name
                 Return voice_name
             End If

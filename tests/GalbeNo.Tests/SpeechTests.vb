@@ -65,16 +65,46 @@ Public Class SpeechTests
     Public Sub Dictation_WithoutMicrophone_SaysSoAndStops()
         Environment.SetEnvironmentVariable("SPEECH_MIC_FILE", App.MicFile & ".missing")
         Dim message As Form = Nothing
+        Dim clicked As Action = Nothing
         Try
-            App.ClickLater(Function() App.Form1.Chk_DICT)
+            clicked = App.ClickLater(Function() App.Form1.Chk_DICT)
             App.WaitFor(Function() Application.OpenForms.OfType(Of GalbeNo.Form_Messages)().Any(Function(f) f.Visible))
             message = App.Get(Function() Application.OpenForms.OfType(Of GalbeNo.Form_Messages)().First())
             Assert.Contains("Can not find an input audio device", App.Get(Function() message.Controls(0).Text))
         Finally
-            Environment.SetEnvironmentVariable("SPEECH_MIC_FILE", App.MicFile)
-            If message IsNot Nothing Then App.Run(Sub() message.Close())
+            ' The microphone is still gone when dictation hands back to the keyword listener.
+            Try
+                If message IsNot Nothing Then App.Run(Sub() message.Close()) : clicked()
+            Finally
+                Environment.SetEnvironmentVariable("SPEECH_MIC_FILE", App.MicFile)
+            End Try
         End Try
-        App.WaitFor(Function() Not App.Form1.Chk_DICT.Checked AndAlso Not App.Form1.Lbl_SrMessage.Visible)
+        Assert.False(App.Get(Function() App.Form1.Chk_DICT.Checked OrElse App.Form1.Lbl_SrMessage.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub KeywordChange_WithoutMicrophone_LeavesNoListenerRunning_UntilASetupSucceeds()
+        SetKeywordSwitch(True)
+        Environment.SetEnvironmentVariable("SPEECH_MIC_FILE", App.MicFile & ".missing")
+        Dim message As Form = Nothing
+        Try
+            Dim clicked = App.ClickLater(Function() App.Form1.Chk_KeywordHard)
+            App.WaitFor(Function() Application.OpenForms.OfType(Of GalbeNo.Form_Messages)().Any(Function(f) f.Visible))
+            message = App.Get(Function() Application.OpenForms.OfType(Of GalbeNo.Form_Messages)().First())
+            App.Run(Sub() message.Close())
+            clicked()
+        Finally
+            Environment.SetEnvironmentVariable("SPEECH_MIC_FILE", App.MicFile)
+        End Try
+        ' The failed setup started nothing, and the end of dictation starts nothing either.
+        App.Run(Sub() GalbeNo.DICT_Stop())
+        App.Say("MY DEAR FRIEND|0.95|1204")
+        Threading.Thread.Sleep(1000)
+        Assert.DoesNotContain("1204", DebugInfo())
+        App.Run(Sub() App.Form1.Chk_KeywordHard.Checked = False)
+        App.Say("MY DEAR FRIEND|0.95|1205")
+        App.WaitFor(Function() App.Form1.Chk_DICT.Checked)
+        App.Click(Function() App.Form1.Chk_DICT)
     End Sub
 
     <Fact>
@@ -89,7 +119,10 @@ Public Class SpeechTests
         Dim path = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", dir & ":" & path)
         Try
+            ' With no voice chosen nothing is spoken.
             App.Run(Sub()
+                        App.Form1.cbVoice.SelectedIndex = -1
+                        GalbeNo.TTSL_SpeakText("no voice")
                         App.Form1.cbVoice.SelectedItem = App.Form1.cbVoice.Items.Cast(Of String)().First(Function(v) v.EndsWith(" English_(America)"))
                         GalbeNo.TTSL_SpeakText("hello from the test")
                     End Sub)
@@ -99,6 +132,7 @@ Public Class SpeechTests
             Loop
             Assert.Contains("hello from the test", IO.File.ReadAllText(log))
             Assert.Contains("-v gmw/en-US", IO.File.ReadAllText(log))
+            Assert.DoesNotContain("no voice", IO.File.ReadAllText(log))
         Finally
             Environment.SetEnvironmentVariable("PATH", path)
         End Try

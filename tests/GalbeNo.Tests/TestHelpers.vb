@@ -69,10 +69,12 @@ Friend NotInheritable Class App
         Run(Sub() GetType(Control).GetMethod(methodName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c(), {args}))
     End Sub
 
-    ' Clicks without waiting, for a click that opens a modal dialog.
-    Friend Shared Sub ClickLater(c As Func(Of Control))
-        Host.BeginInvoke(New Action(Sub() Click(c)))
-    End Sub
+    ' Clicks without waiting, for a click that opens a modal dialog. The action returned waits
+    ' for the click to end and throws what it threw.
+    Friend Shared Function ClickLater(c As Func(Of Control)) As Action
+        Dim clicking = Host.BeginInvoke(New Action(Sub() Click(c)))
+        Return Sub() Host.EndInvoke(clicking)
+    End Function
 
     ' Speaks into the microphone: one utterance a line.
     Friend Shared Sub Say(utterance As String)
