@@ -11,7 +11,7 @@ Module Module_Dictation
     Friend Sub DICT_Start()
         ' Chk_DICT stays checked while dictation runs.
         If Form1.Chk_DICT.Checked Then Exit Sub
-        KewordRecog_StopRecognition()
+        KeywordRecog_StopRecognition()
         Form1.Chk_DICT.Checked = True
         Form1.Lbl_SrMessage.Visible = True
         Sound_SpeechDictationStart2()
@@ -36,7 +36,7 @@ Module Module_Dictation
         Form1.Chk_DICT.Checked = False
         Form1.Lbl_SrMessage.Visible = False
         Sound_SpeechDictationStop()
-        KewordRecog_StartRecognition()
+        KeywordRecog_StartRecognition()
     End Sub
 
     Private Async Sub OnDictationRecognized(ByVal sender As Object, ByVal e As SpeechRecognizedEventArgs)

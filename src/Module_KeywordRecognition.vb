@@ -21,7 +21,7 @@ Module Module_KeywordRecognition
         ' keyword, decoy setting or microphone takes effect on the next start.
         If SRE IsNot Nothing Then
             ' sometimes recheck, with an error change microphone propery
-            KewordRecog_StopRecognition()
+            KeywordRecog_StopRecognition()
             RemoveHandler SRE.SpeechRecognized, AddressOf OnSpeechRecognized
             RemoveHandler SRE.SpeechHypothesized, AddressOf OnSpeechHypothesized
             SRE.Dispose()
@@ -39,23 +39,23 @@ Module Module_KeywordRecognition
             Catch ex As InvalidOperationException
             End Try
 
-            Dim somethings As Choices = New Choices()
+            Dim words As Choices = New Choices()
 
             ' The keyword is upper-cased so it matches the Case labels in AddMoreKeywords and the
             ' exact text comparison in OnSpeechRecognized.
             MainWord = (Form1.cbKeywords.Text).ToUpper
-            somethings.Add(MainWord)
+            words.Add(MainWord)
 
             ' The grammar holds only these choices, so without decoys any similar sound can only
             ' be reported as the keyword. Decoys give near-miss sounds somewhere else to land, and
             ' their results are dropped later because their text differs from MainWord.
             If Form1.Chk_KeywordHard.Checked Then
-                AddMoreKeywords(somethings, MainWord)
+                AddMoreKeywords(words, MainWord)
             End If
 
             Dim gb As GrammarBuilder = New GrammarBuilder()
             gb.Culture = New System.Globalization.CultureInfo(StrCulture)
-            gb.Append(somethings)
+            gb.Append(words)
 
             SRE.LoadGrammar(New Grammar(gb))
             AddHandler SRE.SpeechRecognized, AddressOf OnSpeechRecognized
@@ -72,10 +72,10 @@ Module Module_KeywordRecognition
                 Exit Sub
             End Try
 
-            ' This must be set before starting, because KewordRecog_StartRecognition exits while
+            ' This must be set before starting, because KeywordRecog_StartRecognition exits while
             ' this flag is False.
             KeywordRecognitionWorking = True
-            KewordRecog_StartRecognition()
+            KeywordRecog_StartRecognition()
 
         Catch ex As Exception
             Form_Messages.MessageShow("Error: " & ex.Message &
@@ -418,7 +418,7 @@ Module Module_KeywordRecognition
         End Select
     End Sub
 
-    Friend Sub KewordRecog_StartRecognition()
+    Friend Sub KeywordRecog_StartRecognition()
         ' The flag keeps RecognizeAsync from being started twice on the same engine.
         If KeywordRecognizing Then Exit Sub
         If Not KeywordRecognitionWorking Then Exit Sub
@@ -432,7 +432,7 @@ Module Module_KeywordRecognition
         SRE.RecognizeAsync(RecognizeMode.Multiple)
         KeywordRecognizing = True
     End Sub
-    Friend Sub KewordRecog_StopRecognition()
+    Friend Sub KeywordRecog_StopRecognition()
         ' The running flag is cleared even when setup failed, so a later start is not blocked by a
         ' stale True.
         KeywordRecognizing = False
