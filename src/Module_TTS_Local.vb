@@ -36,15 +36,13 @@ Module Module_TTS_Local
     End Sub
 
     Private Function TTSL_FindVoiceName(s As String) As String
-        Dim voice_name As String
         For Each voice_ As InstalledVoice In TTSL.GetInstalledVoices()
             ' t(2) is the third word of the label, which for built labels is the description's
             ' second word. The first voice whose description contains it is chosen, and "" means
             ' no match, as it does for a label of fewer than three words.
             Dim t() = s.Split(" "c)
             If t.Length > 2 AndAlso voice_.VoiceInfo.Description.Contains(t(2)) Then
-                voice_name = voice_.VoiceInfo.Name
-                Return voice_name
+                Return voice_.VoiceInfo.Name
             End If
         Next
         Return ""
@@ -65,14 +63,14 @@ Module Module_TTS_Local
     End Sub
 
     Friend Sub TTSL_SpeakText(txt As String)
-        Dim vv = TTSL_FindVoiceName(Form1.cbVoice.Text)
-        If vv = "" Then Exit Sub
+        Dim voiceName = TTSL_FindVoiceName(Form1.cbVoice.Text)
+        If voiceName = "" Then Exit Sub
         TTSL_SetSpeed(Form1.tkSpeed.Value)
         TTSL_SetVolume(Form1.tkVolume.Value)
         ' SpeakAsync queues behind earlier prompts, so cancelling first makes new text replace
         ' whatever is still being read.
         TTSL_CancelSpeak()
-        TTSL.SelectVoice(vv)
+        TTSL.SelectVoice(voiceName)
         TTSL.SpeakAsync(txt)
     End Sub
 
