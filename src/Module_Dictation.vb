@@ -24,9 +24,7 @@ Module Module_Dictation
             DictSRE.SetInputToDefaultAudioDevice()
             DictSRE.RecognizeAsync(RecognizeMode.Single)
         Catch ex As Exception
-            Form_Messages.MessageShow("Can not find an input audio device." & vbCrLf & vbCrLf &
-                          "Please connect a microphone or enable it in the ""Sound recording"" panel.",
-                          "Message from GalbeNo", ContentAlignment.TopLeft)
+            MessageNoInputAudioDevice()
             DICT_Stop()
         End Try
     End Sub

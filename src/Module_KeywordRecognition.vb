@@ -66,9 +66,7 @@ Module Module_KeywordRecognition
             Try
                 SRE.SetInputToDefaultAudioDevice()
             Catch ex As Exception
-                Form_Messages.MessageShow("Can not find an input audio device." & vbCrLf & vbCrLf &
-                              "Please connect a microphone or enable it in the ""Sound recording"" panel.",
-                              "Message from GalbeNo", ContentAlignment.TopLeft)
+                MessageNoInputAudioDevice()
                 Exit Sub
             End Try
 
@@ -84,6 +82,13 @@ Module Module_KeywordRecognition
                 "Message from GalbeNo", ContentAlignment.TopLeft)
         End Try
 
+    End Sub
+
+    ' Shown by the keyword listener and by dictation when no microphone can be attached.
+    Friend Sub MessageNoInputAudioDevice()
+        Form_Messages.MessageShow("Can not find an input audio device." & vbCrLf & vbCrLf &
+                      "Please connect a microphone or enable it in the ""Sound recording"" panel.",
+                      "Message from GalbeNo", ContentAlignment.TopLeft)
     End Sub
 
     ' Add keywords fuzzed as hard as possible
